@@ -13,7 +13,7 @@ Public Class InlogForm
         'Code compleet alleen testen op bestaan van user directory
         Dim sftp As SshNet.SftpClient
         Try
-            sftp = New SshNet.SftpClient("203.0.113.10", 22, "root", "YOUR_SFTP_PASSWORD")
+            sftp = New SshNet.SftpClient(My.Settings.Server, 22, "root", "<SFTP_PASSWORD>")
             sftp.Connect()
         Catch ex As Exception
             MsgBox("Geen correcte verbinding actief")

@@ -21,7 +21,7 @@ Public Class MainWindow
     Public Sub New()
         InitializeComponent()
         Try
-            client = New Renci.SshNet.SftpClient("203.0.113.10", 22, "root", "<SFTP_PASSWORD>")
+            client = New Renci.SshNet.SftpClient(My.Settings.Server, 22, "root", "<SFTP_PASSWORD>")
             client.Connect()
         Catch ex As Exception
             MsgBox("Geen juiste internet verbinding aanwezig")
@@ -45,7 +45,7 @@ Public Class MainWindow
     Private Sub GetHuidigeOefeningen()
         Dim client2 = New System.Net.WebClient
         Dim htmlCode As String
-        Dim url As New System.Uri("Http://203.0.113.10/Oefeningen/" + My.Settings.Sportschoolnaam + ".txt")
+        Dim url As New System.Uri("Http://" + My.Settings.Server + "/Oefeningen/" + My.Settings.Sportschoolnaam + ".txt")
 
         htmlCode = client2.DownloadString(url.AbsoluteUri)
         htmlCode = htmlCode.Replace(vbLf, "")
@@ -58,7 +58,7 @@ Public Class MainWindow
             Exit Sub
         End If
 
-        Dim url2 As New System.Uri("Http://203.0.113.10/Oefeningen/" + My.Settings.Sportschoolnaam + "NAV.txt")
+        Dim url2 As New System.Uri("Http://" + My.Settings.Server + "/Oefeningen/" + My.Settings.Sportschoolnaam + "NAV.txt")
         Dim htmlCode2 As String
         htmlCode2 = client2.DownloadString(url2.AbsoluteUri)
         htmlCode2 = htmlCode2.Replace(vbLf, "")
@@ -116,7 +116,7 @@ Public Class MainWindow
         If System.IO.Directory.Exists(Application.UserAppDataPath + "/DownloadFiles") = False Then
             System.IO.Directory.CreateDirectory(Application.UserAppDataPath + "/DownloadFiles")
         End If
-        Dim ExtractPath As String = Application.UserAppDataPath + " /DownloadFiles/UpdateFile.zip"
+        Dim ExtractPath As String = Application.UserAppDataPath + "/DownloadFiles/UpdateFile.zip"
         Dim source As String = "/var/www/html/Algemeen/Backups/" & My.Settings.Sportschoolnaam & "/UpdateFile.zip"
         Dim updateFileLocation As String = Application.UserAppDataPath + "/DataBaseCopy/"
         If System.IO.File.Exists(ExtractPath) = False Then
