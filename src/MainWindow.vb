@@ -186,7 +186,7 @@ Public Class MainWindow
                     Dim path As String() = Item.Split("."c)
                     MediaExtension = path(path.Length - 1)
                 End If
-                videopath = Item.Replace(Application.UserAppDataPath + "/Benoemd\", "")
+                videopath = System.IO.Path.GetFileName(Item)
                 videopath = videopath.Replace("." & MediaExtension, "")
                 lbBenoemd.Items.Add(videopath)
             Next
@@ -213,12 +213,12 @@ Public Class MainWindow
 
             If MediaExtension.Length = 0 Then
                 MediaExtension = path(path.Length - 1)
-                videoNaam = Item.Replace(FolderPath & "\", "")
+                videoNaam = System.IO.Path.GetFileName(Item)
                 videoNaam = videoNaam.Replace("." & MediaExtension, "")
                 lbVideos.Items.Add(videoNaam)
             Else
                 If MediaExtension = extension Then
-                    videoNaam = Item.Replace(FolderPath & "\", "")
+                    videoNaam = System.IO.Path.GetFileName(Item)
                     videoNaam = videoNaam.Replace("." & MediaExtension, "")
                     lbVideos.Items.Add(videoNaam)
                 Else
@@ -305,7 +305,7 @@ Public Class MainWindow
     Private Sub VerplaatsOefening()
         If lbVideos.SelectedIndex > -1 Then
             If lbSuggesties.SelectedIndex > -1 Then
-                My.Computer.FileSystem.CopyFile(FolderPath & "\" & lbVideos.SelectedItem.ToString() & "." & MediaExtension, Application.UserAppDataPath + "/Benoemd\" & lbSuggesties.SelectedItem.ToString() & "." & MediaExtension, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                Microsoft.VisualBasic.FileIO.FileSystem.CopyFile(FolderPath & "\" & lbVideos.SelectedItem.ToString() & "." & MediaExtension, Application.UserAppDataPath + "/Benoemd\" & lbSuggesties.SelectedItem.ToString() & "." & MediaExtension, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
                 lbVideos.Items.RemoveAt(lbVideos.SelectedIndex)
                 OefeningLijst.Remove(CStr(lbSuggesties.SelectedItem))
                 Clear()
@@ -321,7 +321,7 @@ Public Class MainWindow
                         Exit Sub
                     End If
                     If dr = DialogResult.OK Then
-                        My.Computer.FileSystem.CopyFile(FolderPath & "\" & lbVideos.SelectedItem.ToString() & "." & MediaExtension, Application.UserAppDataPath + "/Benoemd\" & lbVideoNaam.Text.ToString() & "." & MediaExtension, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                        Microsoft.VisualBasic.FileIO.FileSystem.CopyFile(FolderPath & "\" & lbVideos.SelectedItem.ToString() & "." & MediaExtension, Application.UserAppDataPath + "/Benoemd\" & lbVideoNaam.Text.ToString() & "." & MediaExtension, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
                         lbVideos.Items.RemoveAt(lbVideos.SelectedIndex)
                         Clear()
                         lbVideoNaam.Text = "Succesvol toegevoegd"
@@ -336,7 +336,7 @@ Public Class MainWindow
         lbBenoemd.Items.Clear()
         Dim FileArray = System.IO.Directory.GetFiles(Application.UserAppDataPath + "/Benoemd")
         For Each Item As String In FileArray
-            videopath = Item.Replace(Application.UserAppDataPath + "/Benoemd\", "")
+            videopath = System.IO.Path.GetFileName(Item)
             videopath = videopath.Replace("." & MediaExtension, "")
             lbBenoemd.Items.Add(videopath)
         Next

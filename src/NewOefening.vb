@@ -68,7 +68,7 @@ Public Class NewOefening
             ' included.
             ofile = My.Computer.FileSystem.OpenTextFileWriter(Application.UserAppDataPath & "/DataBaseCopy/Selectie" & Filter & Spiergroep & ".txt", True)
             ' NaamNew is empty unless WriteNew was called first.
-            ofile.WriteLine(NaamNew & vbTab & "1")
+            ofile.Write(NaamNew & vbTab & "1" & vbNewLine)
             ofile.Close()
 
             ' Resets both selections but keeps NaamNew.

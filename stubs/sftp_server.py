@@ -100,7 +100,10 @@ def serve(connection):
     transport = paramiko.Transport(connection)
     transport.add_server_key(HOST_KEY)
     transport.set_subsystem_handler("sftp", paramiko.SFTPServer, Folder)
-    transport.start_server(server=Login())
+    try:
+        transport.start_server(server=Login())
+    except (paramiko.SSHException, EOFError):
+        transport.close()  # a client that only looked whether the port is open
 
 
 def main():

@@ -28,10 +28,9 @@ Public Module Harness
 
     Private Sub Prepare(serverUp As Boolean)
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Work, "config"))
-        If Directory.Exists(Application.UserAppDataPath) Then Directory.Delete(Application.UserAppDataPath, True)
         VideoUploader.My.Settings("Server") = "127.0.0.1"
         VideoUploader.My.Settings.Sportschoolnaam = Gym
-        If Directory.Exists(Served) Then Directory.Delete(Served, True)
+        If Directory.Exists(Work) Then Directory.Delete(Work, True)
         Dim sample As String = Path.Combine(Repo(), "stubs", "var")
         For Each file As String In Directory.GetFiles(sample, "*", SearchOption.AllDirectories)
             Dim copy As String = Path.Combine(Served, "var", file.Substring(sample.Length + 1))
@@ -89,7 +88,7 @@ Public Module Harness
                                            messages.Add(CStr(open.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(open)))
                                            open.Close()
                                        ElseIf answer IsNot Nothing Then
-                                           answer(open)
+                                           open.BeginInvoke(answer, open)
                                        End If
                                    Next
                                End Sub
@@ -100,6 +99,37 @@ Public Module Harness
             timer.Dispose()
         End Try
         Return messages
+    End Function
+
+    Public Function Videos(folderName As String, ParamArray names As String()) As String
+        Dim folder As String = Path.Combine(Work, folderName)
+        Directory.CreateDirectory(folder)
+        For Each name As String In names
+            Dim info As New ProcessStartInfo("ffmpeg", String.Format("-y -loglevel error -f lavfi -i testsrc=duration=1:size=64x48:rate=5 ""{0}""", Path.Combine(folder, name)))
+            info.UseShellExecute = False
+            Using ffmpeg As Process = Process.Start(info)
+                ffmpeg.WaitForExit()
+                Assert.Equal(0, ffmpeg.ExitCode)
+            End Using
+        Next
+        Return folder
+    End Function
+
+    Public Function ChooseFolder(window As MainWindow, folder As String) As List(Of String)
+        window.fbdVideoFolder.SelectedPath = folder
+        Return Answering(Sub() window.btGetFolder.PerformClick(), Sub(dialog) dialog.AcceptButton.PerformClick())
+    End Function
+
+    ' Names a video with the first exercise that the search gives, and "+".
+    Public Sub NameVideo(window As MainWindow, video As String, search As String)
+        window.lbVideos.SelectedItem = video
+        window.tbNaam.Text = search
+        window.lbSuggesties.SelectedIndex = 0
+        Assert.Empty(Answering(Sub() window.btToevoegen.PerformClick()))
+    End Sub
+
+    Public Function Named(name As String) As String
+        Return Application.UserAppDataPath & "/Benoemd/" & name
     End Function
 
     Public Function Started() As MainWindow

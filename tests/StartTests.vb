@@ -4,7 +4,11 @@ Public Class StartTests
     <Fact>
     Public Sub StartReadsTheGymsExercisesFromTheServer()
         Test(Sub()
+                 Directory.CreateDirectory(Named(""))
+                 IO.File.WriteAllText(Named("Squat.mp4"), "")
                  Dim window As MainWindow = Started()
+                 Assert.Equal({"Squat"}, window.lbBenoemd.Items.Cast(Of String))
+                 Assert.True(window.btVerstuur.Visible)
                  For Each exercise As String In Exercises
                      window.tbNaam.Text = exercise
                      Assert.Equal({exercise}, window.lbSuggesties.Items.Cast(Of String))
@@ -44,10 +48,12 @@ Public Class StartTests
     Public Sub AutoLijstListsTheExercisesWithoutVideo()
         Test(Sub()
                  Dim window As MainWindow = Started()
+                 ChooseFolder(window, Videos("videos", "Een.mp4"))
+                 NameVideo(window, "Een", "bank")
                  window.btAutoLijst.Visible = True
                  window.btAutoLijst.PerformClick()
                  Dim lijst As AutoLijst = Application.OpenForms.OfType(Of AutoLijst).Single()
-                 Assert.Equal(Exercises.OrderBy(Function(n) n), lijst.lbAutoLijst.Items.Cast(Of String).Where(Function(n) n <> "").OrderBy(Function(n) n))
+                 Assert.Equal(Exercises.Skip(1).OrderBy(Function(n) n), lijst.lbAutoLijst.Items.Cast(Of String).Where(Function(n) n <> "").OrderBy(Function(n) n))
                  lijst.Close()
              End Sub)
     End Sub
