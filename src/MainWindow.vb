@@ -503,13 +503,13 @@ Public Class MainWindow
             Voortgang = Uitgevoerd / VideoCount * 100
             Dim DestinationName As String
             If mp4 Then
-                DestinationName = Item.Replace(Application.UserAppDataPath + "/Benoemd\", "")
+                DestinationName = System.IO.Path.GetFileName(Item)
                 If mp4UpperCase Then
                     DestinationName = DestinationName.Replace("." & MediaExtension, ".mp4")
                 End If
 
             Else
-                DestinationName = Item.Replace(Application.UserAppDataPath + "/Geconverteerd\", "")
+                DestinationName = System.IO.Path.GetFileName(Item)
             End If
             Try
                 Using filestream As Stream = File.OpenRead(Item)
