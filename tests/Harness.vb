@@ -28,6 +28,7 @@ Public Module Harness
 
     Private Sub Prepare(serverUp As Boolean)
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Work, "config"))
+        ' Mono reads application settings from the entry program's config, which a test run has not.
         VideoUploader.My.Settings("Server") = "127.0.0.1"
         VideoUploader.My.Settings.Sportschoolnaam = Gym
         If Directory.Exists(Work) Then Directory.Delete(Work, True)
@@ -39,7 +40,7 @@ Public Module Harness
         Next
         If serverUp AndAlso Server Is Nothing Then
             Server = Process.Start(New ProcessStartInfo("/usr/bin/python3", String.Format("""{0}"" ""{1}""", Path.Combine(Repo(), "stubs", "sftp_server.py"), Served)) With {.UseShellExecute = False})
-            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() StopServer()
+            AddHandler AppDomain.CurrentDomain.DomainUnload, AddressOf Finish
             Dim started As Date = Date.Now
             Do Until Listening() OrElse Server.HasExited OrElse Date.Now - started > TimeSpan.FromSeconds(20)
                 Threading.Thread.Sleep(100)
@@ -48,6 +49,11 @@ Public Module Harness
         ElseIf Not serverUp Then
             StopServer()
         End If
+    End Sub
+
+    Private Sub Finish(sender As Object, e As EventArgs)
+        StopServer()
+        Directory.Delete(Work, True)
     End Sub
 
     Private Sub StopServer()
