@@ -21,41 +21,36 @@ def local(path):
     return os.path.join(ROOT, os.path.normpath("/" + path).lstrip("/"))
 
 
-def result(action):
+def answer(action):
+    """What action returns, or the SFTP error code of the OSError that it raises."""
     try:
-        action()
-        return paramiko.SFTP_OK
+        return action()
     except OSError as error:
         return paramiko.SFTPServer.convert_errno(error.errno)
 
 
+def result(action):
+    return answer(lambda: action() or paramiko.SFTP_OK)
+
+
 class Handle(paramiko.SFTPHandle):
     def stat(self):
-        try:
-            return paramiko.SFTPAttributes.from_stat(os.fstat(self.readfile.fileno()))
-        except OSError as error:
-            return paramiko.SFTPServer.convert_errno(error.errno)
+        return answer(lambda: paramiko.SFTPAttributes.from_stat(os.fstat(self.readfile.fileno())))
 
 
 class Folder(paramiko.SFTPServerInterface):
     def list_folder(self, path):
-        try:
-            folder = local(path)
-            return [paramiko.SFTPAttributes.from_stat(os.lstat(os.path.join(folder, name)), name)
-                    for name in os.listdir(folder)]
-        except OSError as error:
-            return paramiko.SFTPServer.convert_errno(error.errno)
+        folder = local(path)
+        return answer(lambda: [paramiko.SFTPAttributes.from_stat(os.lstat(os.path.join(folder, name)), name)
+                               for name in os.listdir(folder)])
 
     def stat(self, path):
-        try:
-            return paramiko.SFTPAttributes.from_stat(os.stat(local(path)))
-        except OSError as error:
-            return paramiko.SFTPServer.convert_errno(error.errno)
+        return answer(lambda: paramiko.SFTPAttributes.from_stat(os.stat(local(path))))
 
     lstat = stat
 
     def open(self, path, flags, attr):
-        try:
+        def opened():
             fd = os.open(local(path), flags | getattr(os, "O_BINARY", 0), 0o644)
             mode = "rb" if flags & (os.O_WRONLY | os.O_RDWR) == 0 else \
                 ("ab" if flags & os.O_APPEND else ("r+b" if flags & os.O_RDWR else "wb"))
@@ -63,8 +58,7 @@ class Folder(paramiko.SFTPServerInterface):
             handle.filename = local(path)
             handle.readfile = handle.writefile = os.fdopen(fd, mode)
             return handle
-        except OSError as error:
-            return paramiko.SFTPServer.convert_errno(error.errno)
+        return answer(opened)
 
     def remove(self, path):
         return result(lambda: os.remove(local(path)))
