@@ -8,6 +8,10 @@ Public Module Harness
     Public ReadOnly Served As String = Path.Combine(Work, "server")
     Private Server As Process
 
+    Sub New()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, AddressOf Finish
+    End Sub
+
     ' Runs a test on a thread of its own, so that what Application.Exit leaves in a thread's
     ' message queue does not end the next test's dialogs.
     Public Sub Test(body As Action, Optional serverUp As Boolean = True)
@@ -40,7 +44,6 @@ Public Module Harness
         Next
         If serverUp AndAlso Server Is Nothing Then
             Server = Process.Start(New ProcessStartInfo("/usr/bin/python3", String.Format("""{0}"" ""{1}""", Path.Combine(Repo(), "stubs", "sftp_server.py"), Served)) With {.UseShellExecute = False})
-            AddHandler AppDomain.CurrentDomain.DomainUnload, AddressOf Finish
             Dim started As Date = Date.Now
             Do Until Listening() OrElse Server.HasExited OrElse Date.Now - started > TimeSpan.FromSeconds(20)
                 Threading.Thread.Sleep(100)
@@ -53,7 +56,7 @@ Public Module Harness
 
     Private Sub Finish(sender As Object, e As EventArgs)
         StopServer()
-        Directory.Delete(Work, True)
+        If Directory.Exists(Work) Then Directory.Delete(Work, True)
     End Sub
 
     Private Sub StopServer()
