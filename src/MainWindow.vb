@@ -384,7 +384,7 @@ Public Class MainWindow
 
         NonAutoVideoFile = My.Computer.FileSystem.OpenTextFileWriter(Application.UserAppDataPath + "/DataBaseCopy/NonAutomaticVideo.txt", True)
         For i As Integer = 0 To lbBenoemd.Items.Count - 1
-            NonAutoVideoFile.WriteLine(lbBenoemd.Items(i).ToString())
+            NonAutoVideoFile.Write(lbBenoemd.Items(i).ToString() & vbNewLine)
         Next
         NonAutoVideoFile.Close()
 

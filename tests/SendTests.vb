@@ -23,7 +23,7 @@ Public Class SendTests
                  Assert.False(window.Visible)
                  Using zip = IO.Compression.ZipFile.OpenRead(Backup)
                      Dim names As String = New StreamReader(zip.GetEntry("NonAutomaticVideo.txt").Open()).ReadToEnd()
-                     Assert.Equal({"Bankdrukken", "Biceps curl"}, names.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries).OrderBy(Function(n) n))
+                     Assert.Equal({"Bankdrukken", "Biceps curl"}, names.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries).OrderBy(Function(n) n))
                  End Using
                  Dim again As MainWindow = Started()
                  again.tbNaam.Text = "Kettlebell"
