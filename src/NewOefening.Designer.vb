@@ -54,7 +54,7 @@ Partial Class NewOefening
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 33.33334!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 33.33334!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 20.0!))
-        Me.TableLayoutPanel1.Controls.Add(Me.btCancel, 1, 9)
+        Me.TableLayoutPanel1.Controls.Add(Me.btCancel, 3, 9)
         Me.TableLayoutPanel1.Controls.Add(Me.Overige, 3, 7)
         Me.TableLayoutPanel1.Controls.Add(Me.Lichaamsgewicht, 2, 7)
         Me.TableLayoutPanel1.Controls.Add(Me.Barbells, 1, 7)

@@ -64,13 +64,16 @@ Public Class NamingTests
                  window.lbVideos.SelectedItem = "Een"
                  window.tbNaam.Text = "Kettlebell swing"
                  window.btAddNew.PerformClick()
+                 Dim cells As TableLayoutPanelCellPosition() = Nothing
                  Dim onlyGroup = Sub(dialog As Form)
                                      Dim nieuw As NewOefening = CType(dialog, NewOefening)
+                                     cells = {nieuw.TableLayoutPanel1.GetPositionFromControl(nieuw.btBevestig), nieuw.TableLayoutPanel1.GetPositionFromControl(nieuw.btCancel)}
                                      nieuw.Spiergroep7.PerformClick()
                                      nieuw.btBevestig.PerformClick()
                                      nieuw.btCancel.PerformClick()
                                  End Sub
                  Assert.Equal({"Selecteer spiergroep en catogorie"}, Answering(Sub() window.btToevoegen.PerformClick(), onlyGroup))
+                 Assert.Equal({New TableLayoutPanelCellPosition(1, 9), New TableLayoutPanelCellPosition(3, 9)}, cells)
                  Assert.Equal({"Een", "Twee"}, window.lbVideos.Items.Cast(Of String).OrderBy(Function(n) n))
                  Dim confirm = Sub(dialog As Form)
                                    Dim nieuw As NewOefening = CType(dialog, NewOefening)
