@@ -14,6 +14,7 @@ Public Class MainWindow
     Dim NonAutoVideoFile As System.IO.StreamWriter
     Dim NonToegevoed As System.IO.StreamWriter
     Dim VideoBenoemd As Boolean
+    Dim NietVerstuurd As Boolean
     Private Addoefening As New NewOefening
     Dim Uploader As New DataBaseUploader
 
@@ -389,6 +390,7 @@ Public Class MainWindow
         NonAutoVideoFile.Close()
 
         If lbBenoemd.Items.Count > 0 Then
+            NietVerstuurd = False
             If MediaExtension.ToLower() = "mp4" Then
                 If MediaExtension = "mp4" Then
                     UploadVideos(True, False)
@@ -398,6 +400,11 @@ Public Class MainWindow
             Else
                 ConverteerVideos()
                 UploadVideos(False, False)
+            End If
+            If NietVerstuurd Then
+                btVerstuur.Text = "Video's versturen"
+                MsgBox("Niet alle oefeningen zijn verstuurd")
+                Exit Sub
             End If
 
             Try
@@ -477,7 +484,7 @@ Public Class MainWindow
                 End If
                 ffMpeg.ConvertMedia(Item, DestinationFile, "mp4")
             Catch ex As Exception
-
+                NietVerstuurd = True
             End Try
             Uitgevoerd = Uitgevoerd + 1
             btVerstuur.Text = "Convertering: " & Voortgang.ToString & "%"
@@ -522,6 +529,7 @@ Public Class MainWindow
                     End Using
                 Catch ex2 As Exception
                     OnderdeHoogte = True
+                    NietVerstuurd = True
                 End Try
 
             End Try

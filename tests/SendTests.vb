@@ -51,6 +51,23 @@ Public Class SendTests
     End Sub
 
     <Fact>
+    Public Sub SendKeepsTheVideosThatFailToUploadUntilTheyAreSent()
+        Test(Sub()
+                 Dim window As MainWindow = Started()
+                 ChooseFolder(window, Videos("videos", "Een.mp4", "Twee.mp4"))
+                 NameVideo(window, "Een", "bank")
+                 NameVideo(window, "Twee", "curl")
+                 Directory.CreateDirectory(GymFolder & "Biceps curl.mp4")
+                 Assert.Equal({"Niet alle oefeningen zijn verstuurd"}, Send(window))
+                 Assert.True(IO.File.Exists(Named("Biceps curl.mp4")))
+                 Assert.True(window.Visible)
+                 Directory.Delete(GymFolder & "Biceps curl.mp4")
+                 Assert.Equal({"Alle oefeningen zijn verstuurd"}, Send(window))
+                 Assert.Equal({"Bankdrukken.mp4", "Biceps curl.mp4"}, Directory.GetFiles(GymFolder, "*.mp4").Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SendWithNothingNamedUploadsNothing()
         Test(Sub()
                  Dim window As MainWindow = Started()
