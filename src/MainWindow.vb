@@ -476,8 +476,8 @@ Public Class MainWindow
             Dim ffMpeg = New FFMpegConverter()
             Dim DestinationFile As String
 
-            DestinationFile = Item.Replace(MediaExtension, "mp4")
-            DestinationFile = DestinationFile.Replace("Benoemd", "Geconverteerd")
+            DestinationFile = System.IO.Path.ChangeExtension(Item, "mp4")
+            DestinationFile = Application.UserAppDataPath + "/Geconverteerd/" + System.IO.Path.GetFileName(DestinationFile)
             Try
                 If System.IO.File.Exists(DestinationFile) Then
                     System.IO.File.Delete(DestinationFile)

@@ -34,18 +34,23 @@ Public Class SendTests
     <Fact>
     Public Sub SendConvertsOtherVideosToMp4First()
         Test(Sub()
+                 Started()
+                 IO.File.AppendAllText(Application.UserAppDataPath & "/DataBaseCopy/SelectieLichaamsgewicht12.txt", "Gravity squat" & vbTab & "1" & vbCrLf)
                  Dim window As MainWindow = Started()
-                 ChooseFolder(window, Videos("videos", "Een.avi"))
+                 ChooseFolder(window, Videos("videos", "Een.avi", "Twee.avi"))
                  NameVideo(window, "Een", "bank")
+                 NameVideo(window, "Twee", "gravity")
                  Assert.Equal({"Alle oefeningen zijn verstuurd"}, Send(window))
-                 Dim probe As New ProcessStartInfo("ffprobe", "-v error -show_entries format=format_name -of csv=p=0 """ & GymFolder & "Bankdrukken.mp4""")
-                 probe.UseShellExecute = False
-                 probe.RedirectStandardOutput = True
-                 Using ffprobe As Process = Process.Start(probe)
-                     Assert.Contains("mp4", ffprobe.StandardOutput.ReadToEnd())
-                     ffprobe.WaitForExit()
-                     Assert.Equal(0, ffprobe.ExitCode)
-                 End Using
+                 For Each video As String In {"Bankdrukken.mp4", "Gravity squat.mp4"}
+                     Dim probe As New ProcessStartInfo("ffprobe", "-v error -show_entries format=format_name -of csv=p=0 """ & GymFolder & video & """")
+                     probe.UseShellExecute = False
+                     probe.RedirectStandardOutput = True
+                     Using ffprobe As Process = Process.Start(probe)
+                         Assert.Contains("mp4", ffprobe.StandardOutput.ReadToEnd())
+                         ffprobe.WaitForExit()
+                         Assert.Equal(0, ffprobe.ExitCode)
+                     End Using
+                 Next
                  Assert.False(Directory.Exists(Application.UserAppDataPath & "/Geconverteerd"))
              End Sub)
     End Sub
