@@ -26,6 +26,7 @@ Public Class MainWindow
             client.Connect()
         Catch ex As Exception
             MsgBox("Geen juiste internet verbinding aanwezig")
+            Application.Exit()
             Exit Sub
         End Try
         My.Computer.FileSystem.CreateDirectory(Application.UserAppDataPath + "/DataBaseCopy")
@@ -367,7 +368,7 @@ Public Class MainWindow
                     End If
                 End If
             Catch ex As Exception
-
+                MsgBox("Fout opgetreden: " + ex.Message.ToString)
             End Try
         Else
             MsgBox("Selecteer een video die je wilt terug plaatsen")
@@ -472,7 +473,7 @@ Public Class MainWindow
         VideoCount = FileArr.Count
         btVerstuur.Text = "Convertering: " & Voortgang.ToString & "%"
         For Each Item As String In FileArr
-            Voortgang = Uitgevoerd / VideoCount * 100
+            Voortgang = (Uitgevoerd + 1) / VideoCount * 100
             Dim ffMpeg = New FFMpegConverter()
             Dim DestinationFile As String
 
@@ -507,7 +508,7 @@ Public Class MainWindow
         btVerstuur.Text = "Uploading: " & Voortgang.ToString & "%"
         For Each Item As String In FileArr
             OnderdeHoogte = False
-            Voortgang = Uitgevoerd / VideoCount * 100
+            Voortgang = (Uitgevoerd + 1) / VideoCount * 100
             Dim DestinationName As String
             If mp4 Then
                 DestinationName = System.IO.Path.GetFileName(Item)
@@ -581,7 +582,7 @@ Public Class MainWindow
 
     Private Sub btAutoLijst_Click(sender As Object, e As EventArgs) Handles btAutoLijst.Click
         Dim AutoList As List(Of String) = New List(Of String)
-        AutoList = OefeningLijst
+        AutoList.AddRange(OefeningLijst)
         For i As Integer = 0 To ToegevoegdLijst.Count - 1
             AutoList.Remove(ToegevoegdLijst(i))
         Next
