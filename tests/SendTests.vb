@@ -7,6 +7,10 @@ Public Class SendTests
         Return Answering(Sub() window.btVerstuur.PerformClick())
     End Function
 
+    Private Function Uploaded() As IEnumerable(Of String)
+        Return Directory.GetFiles(GymFolder, "*.mp4").Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f)
+    End Function
+
     <Fact>
     Public Sub SendUploadsMp4UnderExerciseNamesAndBacksUpTheDatabase()
         Test(Sub()
@@ -17,7 +21,7 @@ Public Class SendTests
                  IO.File.AppendAllText(Application.UserAppDataPath & "/DataBaseCopy/SelectieDumbells3.txt", "Kettlebell swing" & vbTab & "1" & vbCrLf)
                  Assert.Equal({"Alle oefeningen zijn verstuurd"}, Send(window))
 
-                 Assert.Equal({"Bankdrukken.mp4", "Biceps curl.mp4"}, Directory.GetFiles(GymFolder, "*.mp4").Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
+                 Assert.Equal({"Bankdrukken.mp4", "Biceps curl.mp4"}, Uploaded())
                  Assert.False(Directory.Exists(Application.UserAppDataPath & "/Benoemd"))
                  Assert.False(Directory.Exists(Application.UserAppDataPath & "/Verstuurd"))
                  Assert.False(window.Visible)
@@ -68,7 +72,7 @@ Public Class SendTests
                  Assert.True(window.Visible)
                  Directory.Delete(GymFolder & "Biceps curl.mp4")
                  Assert.Equal({"Alle oefeningen zijn verstuurd"}, Send(window))
-                 Assert.Equal({"Bankdrukken.mp4", "Biceps curl.mp4"}, Directory.GetFiles(GymFolder, "*.mp4").Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
+                 Assert.Equal({"Bankdrukken.mp4", "Biceps curl.mp4"}, Uploaded())
              End Sub)
     End Sub
 
@@ -78,7 +82,7 @@ Public Class SendTests
                  Dim window As MainWindow = Started()
                  Dim sample As Byte() = IO.File.ReadAllBytes(Backup)
                  Assert.Equal({"Benoem minimaal een video"}, Send(window))
-                 Assert.Empty(Directory.GetFiles(GymFolder, "*.mp4"))
+                 Assert.Empty(Uploaded())
                  Assert.Equal(sample, IO.File.ReadAllBytes(Backup))
                  Assert.True(window.Visible)
              End Sub)
