@@ -272,7 +272,7 @@ Public Class MainWindow
         Next
     End Sub
 
-    Private Sub txtDiscount_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles lbVideoNaam.KeyPress, lbSuggesties.KeyPress
+    Private Sub Toevoegen_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles lbVideoNaam.KeyPress, lbSuggesties.KeyPress
         ' Tests to see if key pressed was the Enter key. 
         If e.KeyChar = ChrW(Keys.Enter) Then
             VerplaatsOefening()
