@@ -497,7 +497,7 @@ Public Class MainWindow
         Dim VideoCount As Integer
         Dim Uitgevoerd As Integer = 0
         Dim FileArr As String()
-        Dim OnderdeHoogte As Boolean = False
+        Dim UploadMislukt As Boolean = False
         If mp4 Then
             FileArr = System.IO.Directory.GetFiles(Application.UserAppDataPath + "/Benoemd")
         Else
@@ -507,7 +507,7 @@ Public Class MainWindow
         VideoCount = FileArr.Count
         btVerstuur.Text = "Uploading: " & Voortgang.ToString & "%"
         For Each Item As String In FileArr
-            OnderdeHoogte = False
+            UploadMislukt = False
             Voortgang = (Uitgevoerd + 1) / VideoCount * 100
             Dim DestinationName As String
             If mp4 Then
@@ -529,13 +529,13 @@ Public Class MainWindow
                         client.UploadFile(filestream, "/var/www/html/" + My.Settings.Sportschoolnaam + "/" & DestinationName)
                     End Using
                 Catch ex2 As Exception
-                    OnderdeHoogte = True
+                    UploadMislukt = True
                     NietVerstuurd = True
                 End Try
 
             End Try
 
-            If OnderdeHoogte = False Then
+            If UploadMislukt = False Then
                 If mp4 Then
                     Try
                         If System.IO.File.Exists(Item.Replace("Benoemd", "Verstuurd")) Then
