@@ -38,7 +38,7 @@ Public Class MainWindow
         Try
             AddOefeningen()
         Catch ex As Exception
-            MsgBox("Fout bij ophalen database. Melding " + ex.Message.ToString + ", Stacktrace: " + ex.StackTrace.ToString + ", Target Size: " + ex.TargetSite.ToString + ", Source: " + ex.Source.ToString + ", extra data: " + ex.Data.ToString)
+            MsgBox("Fout bij ophalen database. Melding " + ex.Message + ", Stacktrace: " + ex.StackTrace.ToString + ", Target Size: " + ex.TargetSite.ToString + ", Source: " + ex.Source.ToString + ", extra data: " + ex.Data.ToString)
             Application.Exit()
             Exit Sub
         End Try
@@ -175,10 +175,8 @@ Public Class MainWindow
         My.Computer.FileSystem.CreateDirectory(Application.UserAppDataPath + "/Geconverteerd")
         My.Computer.FileSystem.CreateDirectory(Application.UserAppDataPath + "/Verstuurd")
 
-        Dim Folder As String
         wmpOefeningen.windowlessVideo = True
 
-        Folder = ""
         Dim FileArray = System.IO.Directory.GetFiles(Application.UserAppDataPath + "/Benoemd")
         If FileArray.Count > 0 Then
             Dim videopath As String = ""
@@ -248,7 +246,7 @@ Public Class MainWindow
 
                 tbNaam.Focus()
             Catch ex As Exception
-                MsgBox("Fout opgetreden:   " + ex.Message.ToString)
+                MsgBox("Fout opgetreden:   " + ex.Message)
             End Try
         End If
     End Sub
@@ -323,7 +321,7 @@ Public Class MainWindow
                         Exit Sub
                     End If
                     If dr = DialogResult.OK Then
-                        Microsoft.VisualBasic.FileIO.FileSystem.CopyFile(FolderPath & "\" & lbVideos.SelectedItem.ToString() & "." & MediaExtension, Application.UserAppDataPath + "/Benoemd\" & lbVideoNaam.Text.ToString() & "." & MediaExtension, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                        Microsoft.VisualBasic.FileIO.FileSystem.CopyFile(FolderPath & "\" & lbVideos.SelectedItem.ToString() & "." & MediaExtension, Application.UserAppDataPath + "/Benoemd\" & lbVideoNaam.Text & "." & MediaExtension, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
                         lbVideos.Items.RemoveAt(lbVideos.SelectedIndex)
                         Clear()
                         lbVideoNaam.Text = "Succesvol toegevoegd"
@@ -368,7 +366,7 @@ Public Class MainWindow
                     End If
                 End If
             Catch ex As Exception
-                MsgBox("Fout opgetreden: " + ex.Message.ToString)
+                MsgBox("Fout opgetreden: " + ex.Message)
             End Try
         Else
             MsgBox("Selecteer een video die je wilt terug plaatsen")
@@ -571,7 +569,7 @@ Public Class MainWindow
                 wmpOefeningen.Ctlcontrols.play()
                 lbVideoNaam.Text = lbBenoemd.SelectedItem.ToString
             Catch ex As Exception
-                MsgBox("Fout opgetreden: " + ex.Message.ToString)
+                MsgBox("Fout opgetreden: " + ex.Message)
             End Try
         End If
     End Sub
